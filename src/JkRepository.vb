@@ -46,7 +46,7 @@ Public Class JkRepository
         sSql += " ORDER BY jk_ymd DESC "
         sSql += " LIMIT 1 "
 
-        Using rdr = My_Reader(myCon, sSql, WSREC.DBDir)
+        Using rdr = MyReader(myCon, sSql, WSREC.DBDir)
             If rdr.Read Then
                 Return New HealthClaimModel(rdr)
             End If
@@ -67,7 +67,7 @@ Public Class JkRepository
         End If
         sSql += " ORDER BY jk_ymd ASC "
 
-        Using rdr = My_Reader(myCon, sSql, WSREC.DBDir)
+        Using rdr = MyReader(myCon, sSql, WSREC.DBDir)
             If rdr.Read Then
                 Return New HealthClaimModel(rdr)
 

@@ -19,7 +19,7 @@ Public Class YsJkRepository
 
         Dim list As New List(Of HealthClaimModel)
         ' Reads from the DATABASE constant rather than WSREC.DBDir.
-        Using rdr = My_Reader(myCon, sSql, DATABASE)
+        Using rdr = MyReader(myCon, sSql, DATABASE)
             While rdr.Read()
                 Dim model = New HealthClaimModel(rdr)
                 list.Add(model)
@@ -42,7 +42,7 @@ Public Class YsJkRepository
         End If
         sSql += " ORDER BY ys_code ASC, jk_ymd ASC "
         Dim list As New List(Of HealthClaimModel)
-        Using rdr = My_Reader(myCon, sSql, DATABASE)
+        Using rdr = MyReader(myCon, sSql, DATABASE)
             While rdr.Read()
                 Dim model = New HealthClaimModel(rdr)
                 list.Add(model)

@@ -66,8 +66,8 @@ Public Class YsRepository
         End If
         Using rdr = MyReader(myCon, sSql, WSREC.DBDir)
             Dim list As New List(Of YsModel)
-            Dim model As New YsModel
             While rdr.Read()
+                Dim model As New YsModel
                 ' Appending "" turns a DBNull column into an empty string before Trim.
                 model.code = Trim(rdr("ys_code") & "")
                 model.yakgu = Trim(rdr("ys_yakgu") & "")

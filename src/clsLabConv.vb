@@ -10,8 +10,8 @@ Imports FarPoint.Win
 Imports GrapeCity.Win.MultiRow
 Imports Microsoft.Win32
 
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModComSpread.modComSpread
+Imports cspModCommon.modCommon
+Imports cspModComSpread.modComSpread
 Imports pelnodexModComRecord.LabRecord
 Imports pelnodexModComRecord.LamstRecords
 Imports pelnodexModComRecord.GamjinRecord

@@ -1,8 +1,8 @@
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.Model
 Imports MySql.Data.MySqlClient
-Imports pelnodexModCommon
-Imports pelnodexModComSpread
+Imports cspModCommon
+Imports cspModComSpread
 
 Public Class userPiinfo
     ''' <summary>

@@ -1,4 +1,4 @@
-Imports pelnodexModCommon
+Imports cspModCommon
 
 Public Class User인적사항
 
@@ -12,7 +12,7 @@ FROM bh, wj
 WHERE wj_auto = bh_wjauto 
 AND bh_chart = '{0}' ", injukChart)
 
-        Dim myReader = My_Reader(myCon, query, WSREC.DBDir)
+        Dim myReader = modCommon.MyReader(myCon, query, WSREC.DBDir)
 
         With sprSw.ActiveSheet
 

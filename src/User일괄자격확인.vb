@@ -84,6 +84,31 @@ Public Class User일괄자격확인
         ListLoad()
     End Sub
 
+    ''' <summary>
+    ''' Starts the proxy, then writes each ticked patient's stored answer (msg2) into bh. The
+    ''' patient's resident number is wj_etc3 and the mother's wj_etc6; the answers are looked up
+    ''' for branch 1. A patient without an answer is left as it was.
+    ''' </summary>
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+        Dim rList = GetModelList()
+        If ClientProxyStart() = False Then Exit Sub
+
+        BarShow(True)
+        For i As Integer = 0 To rList.Count - 1
+            Dim wj = rList(i).Item1, bh = rList(i).Item2
+            bar.Value = CInt((i + 1) / rList.Count * 100)
+            bar.Text = $"{wj.suname}({wj.chart})"
+            Application.DoEvents()
+
+            Dim ymd = If(optSelectYmd.Checked, dtiYmd.Value.ToString("yyyyMMdd"), bh.chymd)
+            Dim msg2 = GetModel_NMessage2("1", ymd, wj.jinchal, wj.etc3, BabyCheck(wj.etc3), wj.etc6)
+            If msg2 IsNot Nothing Then BhUpdate(wj, msg2, ymd, "", 0)
+        Next
+        BarShow(False)
+
+        ListLoad()
+    End Sub
+
     Private Function GetModelList() As List(Of Tuple(Of WjModel, BhModel))
         Dim rList As New List(Of Tuple(Of WjModel, BhModel))
         For i As Integer = 0 To Sv.RowCount - 1

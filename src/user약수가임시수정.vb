@@ -180,7 +180,7 @@ AND ys_etc3 REGEXP '[^01]'"
 
         Dim db As String = "test"
 
-        Dim arg = $"-uroot -pYOUR_DB_PASSWORD -h""{server}"" -P""{port}"" {db} --binary-mode=1"
+        Dim arg = $"-uroot -p{pwd} -h""{server}"" -P""{port}"" {db} --binary-mode=1"
 
         With p.StartInfo
             .FileName = "mysql.exe"

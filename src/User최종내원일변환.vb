@@ -1,8 +1,8 @@
 Imports System.Windows.Forms
 Imports FarPoint.Win.Spread
 Imports MySql.Data.MySqlClient
-Imports pelnodexModCommon
-Imports pelnodexModComSpread
+Imports cspModCommon
+Imports cspModComSpread
 
 Public Class User최종내원일변환
 #Region "Spread"

@@ -1,0 +1,3 @@
+Public Class DoctorModel
+    Public Property saup As String
+End Class

@@ -1,0 +1,4 @@
+Public Class YsModel
+    Public code As String
+    Public yakgu As String
+End Class

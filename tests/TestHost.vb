@@ -1,0 +1,66 @@
+Imports System.Reflection
+Imports Dapper
+Imports MySql.Data.MySqlClient
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program the way a user does: logs in through frmLogin once, opens the main window,
+''' and answers its message boxes by pressing their first button.
+''' </summary>
+Public Module TestHost
+    Public Const ID As String = "ella", PWD As String = "ella1234"
+    Private ReadOnly db As New MySqlConnection($"server=127.0.0.1;port={Global.ellaRio.My.MySettings.Default.DB_PORT};uid={ID};pwd={PWD};charset=utf8mb4;SslMode=None")
+
+    ''' <summary>
+    ''' Logs in once per run with the given ID and password, as a user fills frmLogin.
+    ''' </summary>
+    Public Function Login(Optional id As String = ID, Optional pwd As String = PWD) As frmLogin
+        Dim f As New frmLogin
+        f.Show()
+        f.txtID.Text = id
+        f.txtPwd.Text = pwd
+        Answer(Sub() f.btnLogin.PerformClick())
+        Return f
+    End Function
+
+    Public Function OpenMain(page As TabPage) As ellaRioMain
+        If cspModCommon.modCommon.myCon Is Nothing Then Login()
+        Dim main As New ellaRioMain
+        main.Show()
+        main.tabMain.SelectedTab = page
+        Application.DoEvents()
+        Return main
+    End Function
+
+    ''' <summary>
+    ''' Runs action and presses the first button of every message box it shows; returns their texts.
+    ''' </summary>
+    Public Function Answer(action As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim boxType = GetType(Form).Assembly.GetType("System.Windows.Forms.MessageBox+MessageBoxForm")
+        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Using t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType() = boxType AndAlso x.Visible).ToList()
+                                       texts.Add(boxType.GetField("msgbox_text", flags).GetValue(f))
+                                       CType(boxType.GetField("buttons", flags).GetValue(f), Button())(0).PerformClick()
+                                   Next
+                               End Sub
+            t.Start()
+            action()
+        End Using
+        Return texts
+    End Function
+
+    ''' <summary>
+    ''' Runs test SQL with its values as parameters (@name from the object's properties).
+    ''' </summary>
+    Public Sub Sql(text As String, Optional param As Object = Nothing)
+        db.Execute(text, param)
+    End Sub
+
+    Public Function Query(Of T)(text As String, Optional param As Object = Nothing) As List(Of T)
+        Return db.Query(Of T)(text, param).ToList()
+    End Function
+End Module
