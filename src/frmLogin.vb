@@ -17,7 +17,7 @@ Public Class frmLogin
 
         Dim csb As New MySqlConnectionStringBuilder With {
             .Server = My.Settings.DB_HOST, .Port = CUInt(My.Settings.DB_PORT), .Database = My.Settings.DB_NAME,
-            .UserID = Trim(txtID.Text), .Password = txtPwd.Text, .CharacterSet = "utf8mb4", .SslMode = MySqlSslMode.None}
+            .UserID = Trim(txtID.Text), .Password = txtPwd.Text, .CharacterSet = "utf8mb4", .SslMode = MySqlSslMode.Disabled}
         Dim con As New MySqlConnection(csb.ConnectionString)
         Try
             con.Open()

@@ -10,12 +10,13 @@ Imports MySql.Data.MySqlClient
 ''' </summary>
 Public Module TestHost
     Public Const ID As String = "ella", PWD As String = "ella1234"
-    Private ReadOnly db As New MySqlConnection($"server=127.0.0.1;port={Global.ellaRio.My.MySettings.Default.DB_PORT};uid={ID};pwd={PWD};charset=utf8mb4;SslMode=None")
+    Private ReadOnly db As New MySqlConnection($"server=127.0.0.1;port={Global.ellaRio.My.MySettings.Default.DB_PORT};uid={ID};pwd={PWD};charset=utf8mb4;SslMode=Disabled")
 
     ''' <summary>
-    ''' Logs in once per run with the given ID and password, as a user fills frmLogin.
+    ''' Starts as modMain does and logs in with the given ID and password, as a user fills frmLogin.
     ''' </summary>
     Public Function Login(Optional id As String = ID, Optional pwd As String = PWD) As frmLogin
+        cspModCommon.DapperMapper.Initialize()
         Dim f As New frmLogin
         f.Show()
         f.txtID.Text = id
@@ -24,11 +25,14 @@ Public Module TestHost
         Return f
     End Function
 
-    Public Function OpenMain(page As TabPage) As ellaRioMain
+    ''' <summary>
+    ''' Logs in when not yet done, opens the main window and shows its page named page (e.g. "tpLymd").
+    ''' </summary>
+    Public Function OpenMain(page As String) As ellaRioMain
         If cspModCommon.modCommon.myCon Is Nothing Then Login()
         Dim main As New ellaRioMain
         main.Show()
-        main.tabMain.SelectedTab = page
+        main.tabMain.SelectedTab = main.tabMain.TabPages(page)
         Application.DoEvents()
         Return main
     End Function

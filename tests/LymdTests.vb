@@ -1,0 +1,18 @@
+Public Class LymdTests
+    <Fact>
+    Public Sub ConvSetsTheNewestHistoryDateOfEveryBranch()
+        Sql("DELETE FROM cs2002.wj; DELETE FROM cs2002.doctor; DELETE FROM cs2002.dd1; DELETE FROM cs2002.dd2;
+INSERT INTO cs2002.doctor (doctor_saup) VALUES ('1'), ('2');
+INSERT INTO cs2002.wj (wj_chart, wj_suname, wj_lymd) VALUES ('00000001', 'A', ''), ('00000002', 'B', ''), ('00000011', 'C', '20200101');
+INSERT INTO cs2002.dd1 (dd_saup, dd_chart, dd_ymd) VALUES ('1', '00000001', '20240105'), ('2', '00000001', '20240310'), ('1', '00000011', '20250101');")
+        Dim main = OpenMain("tpLymd")
+        Dim screen = main.User최종내원일변환1
+        screen.btnSearch.PerformClick()
+        Assert.Equal(2, screen.spr.ActiveSheet.RowCount)
+        screen.btnConv.PerformClick()
+        main.Close()
+
+        Dim lymd = Query(Of String)("SELECT wj_lymd FROM cs2002.wj ORDER BY wj_chart")
+        Assert.Equal({"20240310", "", "20200101"}, lymd)
+    End Sub
+End Class
