@@ -15,13 +15,13 @@ Public Module TestHost
     ''' <summary>
     ''' Starts as modMain does and logs in with the given ID and password, as a user fills frmLogin.
     ''' </summary>
-    Public Function Login(Optional id As String = ID, Optional pwd As String = PWD) As frmLogin
+    Public Function Login(Optional id As String = ID, Optional pwd As String = PWD, Optional ByRef messages As List(Of String) = Nothing) As frmLogin
         cspModCommon.DapperMapper.Initialize()
         Dim f As New frmLogin
         f.Show()
         f.txtID.Text = id
         f.txtPwd.Text = pwd
-        Answer(Sub() f.btnLogin.PerformClick())
+        messages = Answer(Sub() f.btnLogin.PerformClick())
         Return f
     End Function
 
