@@ -189,8 +189,8 @@ Public Class User단가변환
     ''' Turns a percentage box into a factor, e.g. "90" becomes 0.9. CheckTextValue has already
     ''' rejected blank boxes before this is reached.
     ''' </summary>
-    Private Function GetPercentage(text As String) As Single
-        Return CType(text?.Trim, Single) / 100
+    Private Function GetPercentage(text As String) As Double
+        Return CType(text?.Trim, Double) / 100
     End Function
 
     ''' <summary>
@@ -201,10 +201,10 @@ Public Class User단가변환
     ''' </summary>
     Private Sub DangaCheckValue(Yakgu As String, BoDanga As Double, ByRef ilDanga As Double, ByRef jbDanga As Double)
 
-        Dim Ilban1Data As Single = GetPercentage(txtIlban1.Text)
-        Dim Ilban2Data As Single = GetPercentage(txtIlban2.Text)
-        Dim JabooneData As Single = GetPercentage(txtJabo1.Text)
-        Dim JabotwoData As Single = GetPercentage(txtJabo2.Text)
+        Dim Ilban1Data As Double = GetPercentage(txtIlban1.Text)
+        Dim Ilban2Data As Double = GetPercentage(txtIlban2.Text)
+        Dim JabooneData As Double = GetPercentage(txtJabo1.Text)
+        Dim JabotwoData As Double = GetPercentage(txtJabo2.Text)
 
         Dim chkData As Boolean = ChkDangavalue
         Dim chkjabo As Boolean = ChkJbDangavalue

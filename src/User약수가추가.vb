@@ -161,10 +161,10 @@ Public Class User약수가추가
         ' Rates come from fixed-width text, first three characters and characters four to six,
         ' each read as a percentage: "110095" gives 1.10 and 0.95. A non-numeric part falls back
         ' to 1, or 0 for the first.
-        pl1 = If(IsNumeric(Strings.Left(WSREC.IlbanPer, 3)) = True, CSng(Strings.Left(WSREC.IlbanPer, 3)) / 100, 0) '정상
-        pl2 = If(IsNumeric(Mid(WSREC.IlbanPer, 4, 3)) = True, CSng(Mid(WSREC.IlbanPer, 4, 3)) / 100, 1)
-        pl3 = If(IsNumeric(Strings.Left(WSREC.JaboPer, 3)) = True, CSng(Strings.Left(WSREC.JaboPer, 3)) / 100, 1)
-        pl4 = If(IsNumeric(Mid(WSREC.JaboPer, 4, 3)) = True, CSng(Mid(WSREC.JaboPer, 4, 3)) / 100, 1)
+        pl1 = If(IsNumeric(Strings.Left(WSREC.IlbanPer, 3)) = True, CDbl(Strings.Left(WSREC.IlbanPer, 3)) / 100, 0) '정상
+        pl2 = If(IsNumeric(Mid(WSREC.IlbanPer, 4, 3)) = True, CDbl(Mid(WSREC.IlbanPer, 4, 3)) / 100, 1)
+        pl3 = If(IsNumeric(Strings.Left(WSREC.JaboPer, 3)) = True, CDbl(Strings.Left(WSREC.JaboPer, 3)) / 100, 1)
+        pl4 = If(IsNumeric(Mid(WSREC.JaboPer, 4, 3)) = True, CDbl(Mid(WSREC.JaboPer, 4, 3)) / 100, 1)
 
         ' Codes are compared as text. The edit handlers pad numeric codes to eight characters so
         ' their order lines up, and "00000000" to "ZZZZZZZZ" spans every code.
