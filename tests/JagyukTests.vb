@@ -85,15 +85,10 @@ UPDATE cs2002.msg2 SET msg2_jumin = HEX(AES_ENCRYPT(@jumin, @key)), msg2_motherj
 
     ' Runs action, types text into the search box it opens and presses OK; returns the message boxes' texts.
     Private Shared Function Search(text As String, action As Action) As List(Of String)
-        Using t As New Timer With {.Interval = 50}
-            AddHandler t.Tick, Sub()
-                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible AndAlso x.Text = "찾기" AndAlso x.Controls.OfType(Of TextBox).Any()).ToList()
-                                       f.Controls.OfType(Of TextBox).First().Text = text
-                                       f.AcceptButton.PerformClick()
-                                   Next
-                               End Sub
-            t.Start()
-            Return Answer(action)
-        End Using
+        Return Answer(action, Sub(f)
+                                  If f.Text <> "찾기" OrElse Not f.Controls.OfType(Of TextBox).Any() Then Exit Sub
+                                  f.Controls.OfType(Of TextBox).First().Text = text
+                                  f.AcceptButton.PerformClick()
+                              End Sub)
     End Function
 End Class

@@ -54,19 +54,14 @@ INSERT INTO cs2002.firstchartlog (fc_fymd, fc_chart, fc_memo) SELECT prog_ymd, p
         Dim screen = Search(0, "")
         Dim name = Path.Combine(Path.GetTempPath(), $"log{Guid.NewGuid():N}.xlsx")
         Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
-        Dim texts As List(Of String)
         ' The user types the file name into Mono's save dialog and presses its save button.
-        Using t As New Timer With {.Interval = 100}
-            AddHandler t.Tick, Sub()
-                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible AndAlso x.GetType().Name = "DialogForm").ToList()
-                                       Dim dlg = f.GetType().GetField("owner", flags).GetValue(f)
-                                       CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dlg), ComboBox).Text = name
-                                       CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dlg), Button).PerformClick()
-                                   Next
-                               End Sub
-            t.Start()
-            texts = Answer(Sub() screen.btnExcel.PerformClick())
-        End Using
+        Dim texts = Answer(Sub() screen.btnExcel.PerformClick(),
+                           Sub(f)
+                               If f.GetType().Name <> "DialogForm" Then Exit Sub
+                               Dim dlg = f.GetType().GetField("owner", flags).GetValue(f)
+                               CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dlg), ComboBox).Text = name
+                               CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dlg), Button).PerformClick()
+                           End Sub)
         screen.ParentForm.Close()
 
         Assert.Equal({"엑셀 저장이 완료되었습니다."}, texts)

@@ -39,16 +39,21 @@ Public Module TestHost
 
     ''' <summary>
     ''' Runs action and presses the first button of every message box it shows; returns their texts.
+    ''' Any other open form is handed to answerOther, which answers it when it is the one it expects.
     ''' </summary>
-    Public Function Answer(action As Action) As List(Of String)
+    Public Function Answer(action As Action, Optional answerOther As Action(Of Form) = Nothing) As List(Of String)
         Dim texts As New List(Of String)
         Dim boxType = GetType(Form).Assembly.GetType("System.Windows.Forms.MessageBox+MessageBoxForm")
         Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
         Using t As New Timer With {.Interval = 50}
             AddHandler t.Tick, Sub()
-                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType() = boxType AndAlso x.Visible).ToList()
-                                       texts.Add(boxType.GetField("msgbox_text", flags).GetValue(f))
-                                       CType(boxType.GetField("buttons", flags).GetValue(f), Button())(0).PerformClick()
+                                   For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible).ToList()
+                                       If f.GetType() = boxType Then
+                                           texts.Add(boxType.GetField("msgbox_text", flags).GetValue(f))
+                                           CType(boxType.GetField("buttons", flags).GetValue(f), Button())(0).PerformClick()
+                                       ElseIf answerOther IsNot Nothing Then
+                                           answerOther(f)
+                                       End If
                                    Next
                                End Sub
             t.Start()
