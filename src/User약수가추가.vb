@@ -189,14 +189,14 @@ Public Class User약수가추가
                     JkRepository.DeleteJkCode(Me.JkTable, tJoin.Code, Me.Ymd)
                     preCode = tJoin.Code
                 End If
-                Me.HysInsert(tJoin, pl2, pl2, pl3, pl4)
+                Me.HysInsert(tJoin, pl1, pl2, pl3, pl4)
 
             Else
                 If Trim(preCode) <> Trim(tJoin.Code) And Strings.Left(tJoin.Code, 3) = "ZZZ" Then
                     JkRepository.DeleteJkCode(Me.JkTable, tJoin.Code, Me.Ymd)
                     preCode = tJoin.Code
                 End If
-                Me.YsInsert(tJoin, pl2, pl2, pl3, pl4)
+                Me.YsInsert(tJoin, pl1, pl2, pl3, pl4)
             End If
             ' Passes the current position and the total, e.g. 3 and 120, not a computed
             ' percentage.

@@ -7,7 +7,7 @@ Public Class YsAddTests
 
     Private Shared Function Run(Optional setup As Action(Of User약수가추가) = Nothing) As List(Of String)
         Dim main = OpenMain("tpYsAdd"), s = main.User약수가추가1
-        WSREC.IlbanPer = "090090" : WSREC.JaboPer = "080120"
+        WSREC.IlbanPer = "090110" : WSREC.JaboPer = "080120"
         s.txtSyy.Text = "2024" : s.txtSmm.Text = "1" : s.txtSdd.Text = "1"
         s.chkAll.Checked = True
         setup?.Invoke(s)
@@ -28,7 +28,7 @@ INSERT INTO cs2002.ys (ys_code, ys_hmcode) VALUES ('00000001', 'OLD');
 INSERT INTO cs2002.jk (jk_code, jk_ymd, jk_ildanga, jk_jbdanga) VALUES ('00000001', '20240101', '7', '7'), ('ZZZ10001', '20231231', '1', '1'), ('ZZZ10001', '20250101', '1', '1')")
         Assert.Equal({"약수가추가 작업이 완료되었습니다.!!"}, Run(Sub(s) s.chkAdd.Checked = addOnly))
         Assert.Equal({"00000001 " & hmcode, "00000002 0301", "ZZZ10001 "}, Rows("ys", "ys_code, ys_hmcode"))
-        Assert.Equal({jk1, "00000002 20240101 900 1200", "ZZZ10001 20231231 1 1", "ZZZ10001 20240101 450 400"}, Rows("jk", "jk_code, jk_ymd, jk_ildanga, jk_jbdanga"))
+        Assert.Equal({jk1, "00000002 20240101 1100 1200", "ZZZ10001 20231231 1 1", "ZZZ10001 20240101 450 400"}, Rows("jk", "jk_code, jk_ymd, jk_ildanga, jk_jbdanga"))
         Assert.Equal({"00000001 1000", "00000002 1000", "ZZZ10001 500"}, Rows("yj", "ys_code, jk_bodanga"))
     End Sub
 
@@ -39,7 +39,7 @@ INSERT INTO test.ys (ys_code, ys_yakgu) VALUES ('00000002', '1');
 INSERT INTO test.jk (jk_code, jk_ymd, jk_bodanga) VALUES ('00000002', '20240101', '1000')")
         Run(Sub(s) s.chkHan.Checked = True)
         Assert.Equal({"00000002"}, Rows("hys", "ys_code"))
-        Assert.Equal({"00000002 20240101 900 1200"}, Rows("hjk", "jk_code, jk_ymd, jk_ildanga, jk_jbdanga"))
+        Assert.Equal({"00000002 20240101 1100 1200"}, Rows("hjk", "jk_code, jk_ymd, jk_ildanga, jk_jbdanga"))
         Assert.Equal({"00000002"}, Rows("yj", "ys_code"))
         Assert.Empty(Rows("ys", "ys_code").Concat(Rows("jk", "jk_code")))
     End Sub
