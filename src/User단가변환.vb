@@ -82,7 +82,7 @@ Public Class User단가변환
             Return chkYang.CheckState
         End Get
         Set(value As Boolean)
-            If chkYang.CheckState = value Then
+            If value Then
                 chkYang.Checked = True
             Else
                 HanBangCheck.Checked = True
@@ -168,16 +168,16 @@ Public Class User단가변환
 
     Private Function CheckTextValue() As Boolean
 
-        If String.IsNullOrWhiteSpace(txtIlban1.Text) Then
+        If Not IsNumeric(txtIlban1.Text) Then
             Msg("일반단가 재료대 값을 입력해주세요.!! ※ (기본값 100) ※", MessageBoxButtons.OK, 1, "")
             Return False
-        ElseIf String.IsNullOrWhiteSpace(txtIlban2.Text) Then
+        ElseIf Not IsNumeric(txtIlban2.Text) Then
             Msg("일반단가 행위료 값을 입력해주세요.!! ※ (기본값 100) ※", MessageBoxButtons.OK, 1, "")
             Return False
-        ElseIf String.IsNullOrWhiteSpace(txtJabo1.Text) Then
+        ElseIf Not IsNumeric(txtJabo1.Text) Then
             Msg("자보단가 재료대 값을 입력해주세요.!! ※ (기본값 100) ※", MessageBoxButtons.OK, 1, "")
             Return False
-        ElseIf String.IsNullOrWhiteSpace(txtJabo2.Text) Then
+        ElseIf Not IsNumeric(txtJabo2.Text) Then
             Msg("자보단가 행위료 값을 입력해주세요.!! ※ (기본값 100) ※", MessageBoxButtons.OK, 1, "")
             Return False
         End If
@@ -187,7 +187,7 @@ Public Class User단가변환
 
     ''' <summary>
     ''' Turns a percentage box into a factor, e.g. "90" becomes 0.9. CheckTextValue has already
-    ''' rejected blank boxes before this is reached.
+    ''' rejected blank and non-numeric boxes before this is reached.
     ''' </summary>
     Private Function GetPercentage(text As String) As Double
         Return CType(text?.Trim, Double) / 100
@@ -230,7 +230,7 @@ Public Class User단가변환
         Dim LCode As String = Trim(txtLCode.Text)
 
         ' This is an ordinal string comparison. It matches numeric order only because numeric
-        ' codes are padded to eight digits as they are typed.
+        ' codes are padded to eight digits when their box is left.
         If SCode > LCode Then
             Msg("코드입력이 잘 못 되었습니다.!!", MessageBoxButtons.OK, 1, "") : Exit Sub
         End If
@@ -401,10 +401,9 @@ Public Class User단가변환
     End Sub
 
     ''' <summary>
-    ''' Numeric codes are padded to eight digits, so "123" becomes "00000123". Setting Text raises
-    ''' this event again, but the padded value formats to itself, so it stops there.
+    ''' Numeric codes are padded to eight digits when the box is left, so "123" becomes "00000123".
     ''' </summary>
-    Private Sub TextBox_EditValueChanged(sender As Object, e As EventArgs) Handles txtFCode.EditValueChanged, txtLCode.EditValueChanged
+    Private Sub TextBox_Leave(sender As Object, e As EventArgs) Handles txtFCode.Leave, txtLCode.Leave
 
         Dim TextData As String = Trim(sender.Text)
 

@@ -38,7 +38,7 @@ Public Class User약수가추가
 
     ''' <summary>
     ''' Year, month and day are concatenated as typed. An eight-character result depends on the
-    ''' padding done in the edit handlers.
+    ''' padding done when each box is left.
     ''' </summary>
     ReadOnly Property Ymd As String
         Get
@@ -75,7 +75,7 @@ Public Class User약수가추가
     ''' </summary>
     Property ChkHanYvalue As Boolean
         Set(ByVal value As Boolean)
-            If Me.chkYang.CheckState = value Then
+            If value Then
                 Me.chkYang.Checked = True
             Else
                 Me.chkHan.Checked = True
@@ -166,7 +166,7 @@ Public Class User약수가추가
         pl3 = If(IsNumeric(Strings.Left(WSREC.JaboPer, 3)) = True, CDbl(Strings.Left(WSREC.JaboPer, 3)) / 100, 1)
         pl4 = If(IsNumeric(Mid(WSREC.JaboPer, 4, 3)) = True, CDbl(Mid(WSREC.JaboPer, 4, 3)) / 100, 1)
 
-        ' Codes are compared as text. The edit handlers pad numeric codes to eight characters so
+        ' Codes are compared as text. The Leave handler pads numeric codes to eight characters so
         ' their order lines up, and "00000000" to "ZZZZZZZZ" spans every code.
         If Trim(Scode) > Trim(Ecode) Then
             Msg("코드입력이 잘 못 되었습니다.!!", MessageBoxButtons.OK, 1, "")
@@ -180,13 +180,13 @@ Public Class User약수가추가
         End If
 
         Dim percentage = taA.Count
-        ' preCode holds only the last code seen, so each ZZZ code's jk rows are deleted once per
-        ' run of adjacent rows with that code, before anything is inserted for it.
+        ' preCode holds only the last code seen, so each ZZZ code's jk rows (hjk for 한방) are
+        ' deleted once per run of adjacent rows with that code, before anything is inserted for it.
         For Each tJoin In taA
             no += 1
             If Me.chkHan.Checked = True Then
                 If Trim(preCode) <> Trim(tJoin.Code) And Strings.Left(tJoin.Code, 3) = "ZZZ" Then
-                    JkRepository.DeleteJkCode(Me.JkTable, tJoin.Code, Me.Ymd)
+                    JkRepository.DeleteJkCode(Me.HjkTable, tJoin.Code, Me.Ymd)
                     preCode = tJoin.Code
                 End If
                 Me.HysInsert(tJoin, pl1, pl2, pl3, pl4)
@@ -206,7 +206,7 @@ Public Class User약수가추가
     End Sub
 
     Sub HysInsert(ByVal tJoin As HealthClaimModel, ByVal IlI As Double, ByVal IlII As Double, ByVal JaboI As Double, ByVal JaboII As Double)
-        Dim ysCheck = YsRepository.YsExist(tJoin.Code, Me.YsTable)
+        Dim ysCheck = YsRepository.YsExist(tJoin.Code, Me.HysTable)
 
         ' Inserts when the code is absent, or when it exists and add-only is off. With add-only
         ' on, existing rows are left alone.
@@ -214,7 +214,7 @@ Public Class User약수가추가
                 HysRepository.HysTableInsert(tJoin, Me.HysTable)
         End If
 
-        Dim jkCheck = JkRepository.JkExist(tJoin.Code, tJoin.Ymd, Me.JkTable)
+        Dim jkCheck = JkRepository.JkExist(tJoin.Code, tJoin.Ymd, Me.HjkTable)
         Dim sTemp As HealthClaimModel
         Dim defValue As Decimal
 
@@ -312,11 +312,10 @@ Public Class User약수가추가
         Call txtSCode_GotFocus()
     End Sub
 
-    Private Sub TextBoxs_EditValueChanged(sender As Object, e As EventArgs) Handles txtSdd.EditValueChanged, txtSCode.EditValueChanged, txtSyy.EditValueChanged, txtSmm.EditValueChanged, txtECode.EditValueChanged
+    Private Sub TextBoxs_Leave(sender As Object, e As EventArgs) Handles txtSdd.Leave, txtSCode.Leave, txtSyy.Leave, txtSmm.Leave, txtECode.Leave
         Dim tvalue As String = Trim(sender.Text)
 
-        ' Setting Text raises this handler again, but the formatted value formats to itself, so it
-        ' settles after one pass.
+        ' Formats when the box is left, so a value can be typed digit by digit first.
         If IsNumeric(tvalue) = True Then
             Select Case sender.name
                 Case Me.txtSyy.Name

@@ -109,7 +109,7 @@ AND wj_lymd = ''"
             For r As Integer = 0 To Sv.RowCount - 1
                 Dim wj As WjModel = Sv.Cells(r, 0).Tag
 
-                If wj.auto = 0 Then
+                If wj.auto = 0 OrElse CellX(Sv, r, "C").Value = False Then
                     Continue For
                 End If
 

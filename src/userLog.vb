@@ -48,6 +48,7 @@ Public Class userLog
                 Dim sql1 As String = $"
 SELECT TABLE_NAME FROM INFORMATION_SCHEMA.TABLES
 WHERE TABLE_TYPE = 'BASE TABLE'
+  AND TABLE_SCHEMA = DATABASE()
   AND TABLE_NAME LIKE 'ns_bak_%'"
                 arrTable.AddRange(modCommon.DpQuery(Of String)(modCommon.myCon, sql1, Nothing, modCommon.WSREC.DBDir & "log"))
                 For Each strTable As String In arrTable

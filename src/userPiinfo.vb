@@ -90,7 +90,7 @@ ORDER BY ecf_chart, ecf_ymd "
                     piInfo.indate = Trim("" & dr("ecf_insertdate"))
                     Dim wjdata() = Split(Trim("" & dr("wjdata")), "|")
                     ' With no wj row the subquery yields NULL, the split gives one part, and
-                    ' encType and jumin stay unset.
+                    ' encType and jumin stay unset, so the chart is not listed below.
                     If wjdata.Length = 2 Then
                         piInfo.encType = wjdata(0)
                         piInfo.jumin = wjdata(1)
@@ -102,7 +102,7 @@ ORDER BY ecf_chart, ecf_ymd "
                     ' BY ecf_chart keeping a chart's rows together.
                     If chartBuf <> piInfo.Chart Then
                         chartBuf = piInfo.Chart
-                        If Not piInfoExists(piInfo.jumin) Then
+                        If piInfo.jumin <> "" AndAlso Not piInfoExists(piInfo.jumin) Then
                             iRow = iRow + 1
                             .Cells(iRow, 0).Tag = piInfo
                             .Cells(iRow, .Columns("차트번호").Index).Value = piInfo.Chart

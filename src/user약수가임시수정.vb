@@ -32,7 +32,7 @@ Public Class user약수가임시수정
             If rs.Read() Then
                 testEtc3 = Trim(rs.Item("ys_etc3") & "")
             Else
-                testEtc3 = ""
+                testEtc3 = Nothing
             End If
         End Using
 
@@ -40,7 +40,7 @@ Public Class user약수가임시수정
     End Function
 
     ''' <summary>
-    ''' A code missing from test arrives here as an empty string and is still written to live.
+    ''' Only codes found in test arrive here; a code missing from test keeps its live value.
     ''' </summary>
     Private Sub UpdateCs2002YsEtc3(ysCode As String, etc3 As String)
         Dim sql As String = $"UPDATE ys SET ys_etc3 = '{MySqlHelper.EscapeString(etc3)}' WHERE ys_code = '{MySqlHelper.EscapeString(ysCode)}'"
@@ -99,7 +99,7 @@ AND ys_etc3 REGEXP '[^01]'"
 
                 Dim testEtc3 = GetTestYsEtc3(ysCode)
 
-                UpdateCs2002YsEtc3(ysCode, testEtc3)
+                If testEtc3 IsNot Nothing Then UpdateCs2002YsEtc3(ysCode, testEtc3)
 
                 msgbar.Progress(ci, ct, ysCode)
             Next
@@ -180,7 +180,8 @@ AND ys_etc3 REGEXP '[^01]'"
 
         Dim db As String = "test"
 
-        Dim arg = $"-uroot -p{pwd} -h""{server}"" -P""{port}"" {db} --binary-mode=1"
+        ' The password goes to mysql through MYSQL_PWD, not on its command line.
+        Dim arg = $"-uroot -h""{server}"" -P""{port}"" {db} --binary-mode=1"
 
         With p.StartInfo
             .FileName = "mysql.exe"
@@ -190,6 +191,7 @@ AND ys_etc3 REGEXP '[^01]'"
             .CreateNoWindow = False
             .UseShellExecute = False
             .RedirectStandardInput = True
+            .EnvironmentVariables("MYSQL_PWD") = pwd
         End With
 
         p.Start()

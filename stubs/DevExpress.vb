@@ -173,22 +173,10 @@ Namespace DevExpress.XtraEditors
         Public Property MaxLength As Integer
     End Class
 
-    ''' <summary>
-    ''' A text box that raises EditValueChanged whenever its text changes. A value that a handler
-    ''' reformats while the user types keeps the caret at its end, so typing goes on after it.
-    ''' </summary>
     Public Class TextEdit
         Inherits TextBox
 
-        Public Event EditValueChanged As EventHandler
-
         Public ReadOnly Property Properties As New TextEditProperties
-
-        Protected Overrides Sub OnTextChanged(e As EventArgs)
-            MyBase.OnTextChanged(e)
-            RaiseEvent EditValueChanged(Me, e)
-            If Focused Then SelectionStart = TextLength
-        End Sub
     End Class
 
     Public Class CheckBoxOptions

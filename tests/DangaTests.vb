@@ -1,5 +1,6 @@
 Public Class DangaTests
     Private Shared Function Run(main As ellaRioMain) As List(Of String)
+        main.btnDanga.Focus()
         Return Answer(Sub() main.btnDanga.PerformClick())
     End Function
 
@@ -10,17 +11,17 @@ Public Class DangaTests
     <Fact>
     Public Sub RangeConvertsFeesTo3PlacesAndMaterialsToWholeUnitsHalfAwayFromZero()
         Sql("DELETE FROM cs2002.ys; DELETE FROM cs2002.jk;
-INSERT INTO cs2002.ys (ys_code, ys_yakgu) VALUES ('00000001', '1'), ('00000002', '2'), ('00000003', '3'), ('00000005', '3');
+INSERT INTO cs2002.ys (ys_code, ys_yakgu) VALUES ('00000001', '1'), ('00000002', '2'), ('00000003', '3'), ('00000012', '3');
 INSERT INTO cs2002.jk (jk_code, jk_ymd, jk_bodanga, jk_ildanga, jk_jbdanga) VALUES ('00000001', '20240101', '1234.5678', '0', '0'),
-('00000002', '20240101', '100', '0', '0'), ('00000003', '20240101', '12345', '0', '0'), ('00000005', '20240101', '12345', '0', '0')")
+('00000002', '20240101', '100', '0', '0'), ('00000003', '20240101', '12345', '0', '0'), ('00000012', '20240101', '12345', '0', '0')")
         Dim main = OpenMain("tpDanga"), s = main.User단가변환1
         s.txtIlban1.Text = "90" : s.txtIlban2.Text = "80" : s.txtJabo1.Text = "70" : s.txtJabo2.Text = "60"
-        s.txtFCode.Text = "1" : s.txtLCode.Text = "4"
+        TypeIn(s.txtFCode, "1") : TypeIn(s.txtLCode, "11")
         Assert.Equal({"단가변환이 완료되었습니다.!!"}, Run(main))
         Assert.Equal("3 / 3", main.barDanga.Text)
         main.Close()
         ' 12345 x 90% = 11110.5 -> 11111, x 70% = 8641.5 -> 8642
-        Assert.Equal({"00000001 20240101 987.654 740.741", "00000002 20240101 80 60", "00000003 20240101 11111 8642", "00000005 20240101 0 0"}, Jk())
+        Assert.Equal({"00000001 20240101 987.654 740.741", "00000002 20240101 80 60", "00000003 20240101 11111 8642", "00000012 20240101 0 0"}, Jk())
     End Sub
 
     <Theory>
@@ -54,7 +55,7 @@ INSERT INTO cs2002.jk (jk_code, jk_ymd, jk_bodanga, jk_ildanga, jk_jbdanga) VALU
 ('00000002', '20240601', '50', '1', '1'), ('00000002', '20260101', '70', '1', '1'), ('00000003', '20230101', '10', '1', '1')")
         Dim main = OpenMain("tpDanga"), s = main.User단가변환1
         s.txtIlban1.Text = "50" : s.txtJabo1.Text = "200"
-        s.txtFCode.Text = "1" : s.txtLCode.Text = "3"
+        TypeIn(s.txtFCode, "1") : TypeIn(s.txtLCode, "3")
         s.DateFilterCheck.Checked = True
         s.DatePicker.EditValue = New Date(2024, 1, 1)
         Run(main)
@@ -65,16 +66,18 @@ INSERT INTO cs2002.jk (jk_code, jk_ymd, jk_bodanga, jk_ildanga, jk_jbdanga) VALU
     End Sub
 
     <Theory>
-    <InlineData("5", "1", True, False, "코드입력이 잘 못 되었습니다.!!")>
-    <InlineData("1", "1", False, False, "일반단가나 자보단가 둘중 하나는 변환하여야 합니다.!!")>
-    <InlineData("2", "3", True, False, "변환할 약수가가 없습니다.!!")>
-    <InlineData("2", "3", True, True, "변환할 약수가가 없습니다.!!")>
-    Public Sub ErrorsSaySoAndChangeNothing(f As String, l As String, prices As Boolean, perDate As Boolean, message As String)
+    <InlineData("5", "1", True, False, "100", "코드입력이 잘 못 되었습니다.!!")>
+    <InlineData("1", "1", True, False, "9O", "일반단가 재료대 값을 입력해주세요.!! ※ (기본값 100) ※")>
+    <InlineData("1", "1", False, False, "100", "일반단가나 자보단가 둘중 하나는 변환하여야 합니다.!!")>
+    <InlineData("2", "3", True, False, "100", "변환할 약수가가 없습니다.!!")>
+    <InlineData("2", "3", True, True, "100", "변환할 약수가가 없습니다.!!")>
+    Public Sub ErrorsSaySoAndChangeNothing(f As String, l As String, prices As Boolean, perDate As Boolean, ilban1 As String, message As String)
         Sql("DELETE FROM cs2002.ys; DELETE FROM cs2002.jk;
 INSERT INTO cs2002.ys (ys_code, ys_yakgu) VALUES ('00000001', '3');
 INSERT INTO cs2002.jk (jk_code, jk_ymd, jk_bodanga, jk_ildanga, jk_jbdanga) VALUES ('00000001', '20240101', '10', '0', '0')")
         Dim main = OpenMain("tpDanga"), s = main.User단가변환1
-        s.txtFCode.Text = f : s.txtLCode.Text = l
+        s.txtIlban1.Text = ilban1
+        TypeIn(s.txtFCode, f) : TypeIn(s.txtLCode, l)
         s.chkIlDanga.Checked = prices : s.chkJbDanga.Checked = prices
         s.DateFilterCheck.Checked = perDate
         Assert.Equal({message}, Run(main))

@@ -18,9 +18,10 @@ Public Class LogTests
         Return Enumerable.Range(0, sheet.RowCount).Select(Function(r) CStr(sheet.Cells(r, sheet.ColumnCount - 1).Value)).ToArray()
     End Function
 
+    ' A backup table of the same name in another database (test) is not read.
     <Fact>
     Public Sub NursingLogsMergeBackupTablesByLogDate()
-        Sql("DELETE FROM cs2002.nslogs; DROP TABLE IF EXISTS cs2002log.ns_bak_t; CREATE TABLE cs2002log.ns_bak_t LIKE cs2002.nslogs;
+        Sql("DELETE FROM cs2002.nslogs; DROP TABLE IF EXISTS cs2002log.ns_bak_t, test.ns_bak_t; CREATE TABLE cs2002log.ns_bak_t LIKE cs2002.nslogs; CREATE TABLE test.ns_bak_t LIKE cs2002.nslogs;
 INSERT INTO cs2002.nslogs (ns_logdate, ns_ymd, ns_chart, ns_memo) VALUES ('2024-03-02 10:00', '20240302', '00000001', 'n2'),
  ('2024-03-01 08:00', '20240229', '00000001', 'early'), ('2024-03-01 09:00', '20240301', '00000002', 'other');
 INSERT INTO cs2002log.ns_bak_t (ns_logdate, ns_ymd, ns_chart, ns_memo) VALUES ('2024-03-03 12:00', '20240303', '00000001', 'b3'),
@@ -30,7 +31,7 @@ INSERT INTO cs2002log.ns_bak_t (ns_logdate, ns_ymd, ns_chart, ns_memo) VALUES ('
             Assert.Equal({"b1", "n2", "b3"}, LastColumn(screen))
             screen.ParentForm.Close()
         Finally
-            Sql("DROP TABLE cs2002log.ns_bak_t")
+            Sql("DROP TABLE cs2002log.ns_bak_t, test.ns_bak_t")
         End Try
     End Sub
 

@@ -1,4 +1,5 @@
 Public Class PiinfoTests
+    ' 00000002 has consent; 00000004 has no patient row, so no resident number to record.
     <Fact>
     Public Sub ConvertsTheFirstFormOfEachChartWithoutConsent()
         Sql("DELETE FROM emr.emrchartforms; DELETE FROM cs2002.wj; DELETE FROM cs2002.piinformation;
@@ -7,7 +8,7 @@ INSERT INTO cs2002.wj (wj_chart, wj_jumin, wj_enctype) VALUES ('00000001', 'J1',
 INSERT INTO cs2002.piinformation (pi_jumin) VALUES ('J2');
 INSERT INTO emr.emrchartforms (ecf_saup, ecf_chart, ecf_suname, ecf_ymd, ecf_mrfname, ecf_username, ecf_mrfcode) VALUES
  ('1', '00000001', 'A', '20240102', 'F', 'u', '0000000123'), ('1', '00000001', 'A', '20240101', 'F', 'u', '0000000123'),
- ('1', '00000002', 'B', '20240101', 'F', 'u', '0000000123'), ('1', '00000003', 'C', '20240101', 'F', 'u', '0000000999');")
+ ('1', '00000002', 'B', '20240101', 'F', 'u', '0000000123'), ('1', '00000003', 'C', '20240101', 'F', 'u', '0000000999'), ('1', '00000004', 'D', '20240101', 'F', 'u', '0000000123');")
         Login()
         Dim screen = OpenMain("tpPiinfo").UserPiinfo1, sheet = screen.spr.ActiveSheet
         screen.txtMrfCode.Focus()

@@ -63,6 +63,15 @@ Public Module TestHost
     End Function
 
     ''' <summary>
+    ''' Types text into box key by key, as a user does: each key goes in at the caret.
+    ''' </summary>
+    Public Sub TypeIn(box As TextBox, text As String)
+        box.Focus()
+        box.SelectAll()
+        For Each c In text : box.SelectedText = c : Next
+    End Sub
+
+    ''' <summary>
     ''' Runs test SQL with its values as parameters (@name from the object's properties).
     ''' </summary>
     Public Sub Sql(text As String, Optional param As Object = Nothing)

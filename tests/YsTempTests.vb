@@ -39,16 +39,17 @@ Public Class YsTempTests
         Assert.Equal(restored, String.Join(",", Etc3("test")))
     End Sub
 
+    ' 00000004 is flagged but missing from test, so it keeps its value.
     <Fact>
     Public Sub ConvCopiesTestEtc3OfTheCodesFlaggedC()
         Sql("DELETE FROM cs2002.ys; DELETE FROM cs2002.yslog; DELETE FROM test.ys;
-INSERT INTO cs2002.ys (ys_code, ys_etc3) VALUES ('00000001', 'old'), ('00000002', 'old'), ('00000003', 'old');
-INSERT INTO cs2002.yslog (ys_code, ys_loggubun) VALUES ('00000001', 'C'), ('00000001', 'C'), ('00000002', 'C'), ('00000003', 'U');
+INSERT INTO cs2002.ys (ys_code, ys_etc3) VALUES ('00000001', 'old'), ('00000002', 'old'), ('00000003', 'old'), ('00000004', 'old');
+INSERT INTO cs2002.yslog (ys_code, ys_loggubun) VALUES ('00000001', 'C'), ('00000001', 'C'), ('00000002', 'C'), ('00000003', 'U'), ('00000004', 'C');
 INSERT INTO test.ys (ys_code, ys_hmcode, ys_etc3) VALUES ('00000001', '0301', '0101'), ('00000002', '0501', '0120'), ('00000003', '0301', '1111')")
         Dim main = OpenMain("tpYsTemp")
         Assert.Equal({"완료"}, Answer(Sub() main.User약수가임시수정1.btnConv.PerformClick()))
         main.Close()
-        Assert.Equal({"00000001 0101", "00000002 0120", "00000003 old"}, Etc3("cs2002"))
+        Assert.Equal({"00000001 0101", "00000002 0120", "00000003 old", "00000004 old"}, Etc3("cs2002"))
     End Sub
 
     <Theory>
