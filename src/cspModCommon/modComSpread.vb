@@ -1,5 +1,6 @@
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
+Imports cspModCommon
 
 Namespace Global.cspModComSpread
     ''' <summary>
@@ -50,7 +51,7 @@ Namespace Global.cspModComSpread
                     Exit Sub
                 End If
             Next
-            MessageBox.Show($"'{find}'을(를) 찾지 못했습니다.", "찾기", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Msg($"'{find}'을(를) 찾지 못했습니다.", MessageBoxButtons.OK, 1, "찾기")
         End Sub
 
         ''' <summary>
@@ -90,7 +91,7 @@ Namespace Global.cspModComSpread
                                            overwriteFile:=True)
 
             If showDoneMessage Then
-                MessageBox.Show("엑셀 저장이 완료되었습니다.", "엑셀저장", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Msg("엑셀 저장이 완료되었습니다.", MessageBoxButtons.OK, 1, "엑셀저장")
             End If
         End Sub
 
