@@ -258,7 +258,7 @@ Public Class User단가변환
         ' In per-date mode each code is converted at the chosen date. Then the row returned by the
         ' ascending lookup is converted as well.
         If ChkYmdvalue Then
-            Dim dt As List(Of YsModel) = YsRepository.GetSeachCode(ChkAllvalue, YsTable, IncludeBase, SCode, LCode, yg)
+            Dim dt As List(Of YsModel) = YsRepository.GetSearchCode(ChkAllvalue, YsTable, IncludeBase, SCode, LCode, yg)
             If dt.Count = 0 Then Msg("변환할 약수가가 없습니다.!!", MessageBoxButtons.OK, 1, "") : Exit Sub
 
             Dim j As Integer

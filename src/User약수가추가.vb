@@ -145,9 +145,9 @@ Public Class User약수가추가
 
         ' With all codes checked, the typed range is ignored.
         If ChkAllvalue = True Then
-            taA = YsJkRepository.GetAllVlaue(Me.YsTable, Me.JkTable, Me.Ymd, ChkKibonvalue)
+            taA = YsJkRepository.GetAllValue(Me.YsTable, Me.JkTable, Me.Ymd, ChkKibonvalue)
         Else
-            taA = YsJkRepository.GetVlaue(Me.YsTable, Me.JkTable, Me.Scode, Me.Ecode, Me.Ymd, ChkKibonvalue)
+            taA = YsJkRepository.GetValue(Me.YsTable, Me.JkTable, Me.Scode, Me.Ecode, Me.Ymd, ChkKibonvalue)
         End If
 
         Return taA

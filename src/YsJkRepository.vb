@@ -7,7 +7,7 @@ Public Class YsJkRepository
     ''' Joins ys and jk on code. Each code appears once per jk row dated on or after ymd, sorted by
     ''' code and then date.
     ''' </summary>
-    Public Shared Function GetAllVlaue(ysTable As String, jkTable As String, ymd As String, chkKibonvalue As Boolean) As List(Of HealthClaimModel)
+    Public Shared Function GetAllValue(ysTable As String, jkTable As String, ymd As String, chkKibonvalue As Boolean) As List(Of HealthClaimModel)
         Dim sSql As String = $" SELECT * FROM {ysTable}, {jkTable} 
       WHERE ys_code = jk_code 
       And jk_ymd >= '{Esc(ymd)}' "
@@ -31,7 +31,7 @@ Public Class YsJkRepository
     ''' <summary>
     ''' The code range is inclusive at both ends and compares as strings.
     ''' </summary>
-    Public Shared Function GetVlaue(ysTable As String, jkTable As String, scode As String, ecode As String, ymd As String, chkKibonvalue As Boolean) As List(Of HealthClaimModel)
+    Public Shared Function GetValue(ysTable As String, jkTable As String, scode As String, ecode As String, ymd As String, chkKibonvalue As Boolean) As List(Of HealthClaimModel)
         Dim sSql As String = $" SELECT * FROM {ysTable}, {jkTable} 
       WHERE ys_code = jk_code 
       AND jk_code >= '{Esc(scode)}' 

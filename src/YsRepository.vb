@@ -44,7 +44,7 @@ Public Class YsRepository
         End With
     End Sub
 
-    Public Shared Function GetSeachCode(ChkAllvalue As Boolean, ysTable As String, sBase As Boolean, FCode As String, Lcode As String, sYakgu As String)
+    Public Shared Function GetSearchCode(ChkAllvalue As Boolean, ysTable As String, sBase As Boolean, FCode As String, Lcode As String, sYakgu As String)
         Dim sSql As String
         If ChkAllvalue Then
             sSql = $" SELECT ys_code, ys_yakgu FROM {ysTable} 
