@@ -5,7 +5,7 @@ Public Class User단가변환
 
     Public Event TextBoxEditKeyPressed()
     Public Event CheckedChangedYangHan()
-    Public Event ProgressBar(percentage As Integer, allcnt As Integer)
+    Public Event ProgressBar(position As Integer, allcnt As Integer)
 
     Public ReadOnly Property YsTable As String
         Get
@@ -155,7 +155,7 @@ Public Class User단가변환
         End If
     End Sub
 
-    Private Sub txtSCode_GotFocus()
+    Private Sub SelectAllText()
 
         txtIlban1.SelectAll()
         txtIlban2.SelectAll()
@@ -322,8 +322,7 @@ Public Class User단가변환
                     End If
                 End If
 
-                ' The first argument is the 1-based row position, not a percentage. The 3rd of 40
-                ' rows raises (3, 40).
+                ' The position is 1-based: the 3rd of 40 rows raises (3, 40).
                 RaiseEvent ProgressBar(j, dt.Count)
 
             Next
@@ -396,7 +395,7 @@ Public Class User단가변환
     Private Sub Text_Click(sender As Object, e As EventArgs) Handles txtLCode.Click, txtIlban2.Click, txtJabo1.Click, txtJabo2.Click,
             txtIlban1.Click, txtFCode.Click
 
-        txtSCode_GotFocus()
+        SelectAllText()
 
     End Sub
 

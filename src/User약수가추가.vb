@@ -4,7 +4,7 @@ Imports cspModCommon.modCommon
 Public Class User약수가추가
     Public Event TextBoxEditKeyPressed()
     Public Event CheckedChangedYangHan()
-    Public Event ProgressBar(ByVal percentage As Integer, ByVal allcnt As Integer)
+    Public Event ProgressBar(ByVal position As Integer, ByVal allcnt As Integer)
 
     ReadOnly Property YsTable() As String
         Get
@@ -124,13 +124,13 @@ Public Class User약수가추가
     ''' </summary>
     Sub New()
         InitializeComponent()
-        txtSCode_GotFocus()
+        SelectAllText()
         Me.txtSyy.Text = CStr(modCommon.sFormat(Date.Now, "yyyy"))
         Me.txtSmm.Text = CStr(modCommon.sFormat(Date.Now, "MM"))
         Me.txtSdd.Text = CStr(modCommon.sFormat(Date.Now, "dd"))
     End Sub
 
-    Private Sub txtSCode_GotFocus()
+    Private Sub SelectAllText()
         Me.txtSyy.SelectAll()
         Me.txtSmm.SelectAll()
         Me.txtSdd.SelectAll()
@@ -179,7 +179,7 @@ Public Class User약수가추가
             Exit Sub
         End If
 
-        Dim percentage = taA.Count
+        Dim allcnt = taA.Count
         ' preCode holds only the last code seen, so each ZZZ code's jk rows (hjk for 한방) are
         ' deleted once per run of adjacent rows with that code, before anything is inserted for it.
         For Each tJoin In taA
@@ -198,9 +198,8 @@ Public Class User약수가추가
                 End If
                 Me.YsInsert(tJoin, pl1, pl2, pl3, pl4)
             End If
-            ' Passes the current position and the total, e.g. 3 and 120, not a computed
-            ' percentage.
-            RaiseEvent ProgressBar(no, percentage)
+            ' Passes the current position and the total, e.g. 3 and 120.
+            RaiseEvent ProgressBar(no, allcnt)
         Next
         Msg("약수가추가 작업이 완료되었습니다.!!", MessageBoxButtons.OK, 1, "")
     End Sub
@@ -309,7 +308,7 @@ Public Class User약수가추가
     End Sub
 
     Private Sub txtSCode_Click(sender As Object, e As EventArgs) Handles txtSCode.Click, txtSdd.Click, txtSyy.Click, txtSmm.Click, txtECode.Click
-        Call txtSCode_GotFocus()
+        Call SelectAllText()
     End Sub
 
     Private Sub TextBoxs_Leave(sender As Object, e As EventArgs) Handles txtSdd.Leave, txtSCode.Leave, txtSyy.Leave, txtSmm.Leave, txtECode.Leave

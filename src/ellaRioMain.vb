@@ -17,8 +17,8 @@ Public Class ellaRioMain
         User단가변환1.DangaConv()
     End Sub
 
-    Private Sub User단가변환1_ProgressBar(percentage As Integer, allcnt As Integer) Handles User단가변환1.ProgressBar
-        ShowProgress(barDanga, percentage, allcnt)
+    Private Sub User단가변환1_ProgressBar(position As Integer, allcnt As Integer) Handles User단가변환1.ProgressBar
+        ShowProgress(barDanga, position, allcnt)
     End Sub
 
     Private Sub User단가변환1_TextBoxEditKeyPressed() Handles User단가변환1.TextBoxEditKeyPressed
@@ -29,8 +29,8 @@ Public Class ellaRioMain
         User약수가추가1.ysAdd()
     End Sub
 
-    Private Sub User약수가추가1_ProgressBar(percentage As Integer, allcnt As Integer) Handles User약수가추가1.ProgressBar
-        ShowProgress(barYsAdd, percentage, allcnt)
+    Private Sub User약수가추가1_ProgressBar(position As Integer, allcnt As Integer) Handles User약수가추가1.ProgressBar
+        ShowProgress(barYsAdd, position, allcnt)
     End Sub
 
     Private Sub User약수가추가1_TextBoxEditKeyPressed() Handles User약수가추가1.TextBoxEditKeyPressed
