@@ -361,7 +361,7 @@ Public Class User단가변환
 
         ' Enter moves focus through the boxes in input order. On the last box it raises
         ' TextBoxEditKeyPressed instead, leaving the host to act.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = vbCr Then
 
             Select Case sender.name
 

@@ -125,9 +125,9 @@ Public Class User약수가추가
     Sub New()
         InitializeComponent()
         SelectAllText()
-        Me.txtSyy.Text = CStr(modCommon.sFormat(Date.Now, "yyyy"))
-        Me.txtSmm.Text = CStr(modCommon.sFormat(Date.Now, "MM"))
-        Me.txtSdd.Text = CStr(modCommon.sFormat(Date.Now, "dd"))
+        Me.txtSyy.Text = modCommon.sFormat(Date.Now, "yyyy")
+        Me.txtSmm.Text = modCommon.sFormat(Date.Now, "MM")
+        Me.txtSdd.Text = modCommon.sFormat(Date.Now, "dd")
     End Sub
 
     Private Sub SelectAllText()
@@ -214,24 +214,21 @@ Public Class User약수가추가
         End If
 
         Dim jkCheck = JkRepository.JkExist(tJoin.Code, tJoin.Ymd, Me.HjkTable)
-        Dim sTemp As HealthClaimModel
-        Dim defValue As Decimal
+        Dim boDanga As Decimal
 
         If jkCheck = True And Me.ChkAddvalue = False Or jkCheck = False Then
-            sTemp = tJoin
-            ' An unparseable Bodanga leaves defValue at 0, so both computed prices become 0.
-            Decimal.TryParse(tJoin.Bodanga, defValue)
+            ' An unparseable Bodanga reads as 0, so both computed prices become 0.
+            Decimal.TryParse(tJoin.Bodanga, boDanga)
             ' ZZZ codes keep their prices as they are. Other codes take Bodanga times the rates.
-            If Strings.Left(sTemp.Code, 3) <> "ZZZ" Then
+            If Strings.Left(tJoin.Code, 3) <> "ZZZ" Then
                 ' Yakgu "1" or "2" selects the second rate of each pair.
                 Dim blnJabo As Boolean = tJoin.Yakgu = "1" OrElse tJoin.Yakgu = "2"
-                Dim sper = If(blnJabo, JaboII, JaboI)
-                Dim Iper = If(blnJabo, IlII, IlI)
-                sTemp.Jbdanga = CStr(Convert.ToDouble(defValue) * sper)
-                sTemp.Ildanga = CStr(Convert.ToDouble(defValue) * Iper)
+                Dim jbPer = If(blnJabo, JaboII, JaboI)
+                Dim ilPer = If(blnJabo, IlII, IlI)
+                tJoin.Jbdanga = CStr(boDanga * jbPer)
+                tJoin.Ildanga = CStr(boDanga * ilPer)
             End If
             HjkRepository.HjkTableInsert(tJoin, Me.HjkTable)
-            sTemp = Nothing
         End If
 
         ' Runs for every record, whatever the add-only setting.
@@ -249,19 +246,17 @@ Public Class User약수가추가
 
         ' Same existence rule as the ys insert above, checked per code and date.
         If jkCheck = True And Me.ChkAddvalue = False Or jkCheck = False Then
-            Dim sTemp As HealthClaimModel = tJoin
-            Dim defValue As Decimal
-            Decimal.TryParse(tJoin.Bodanga, defValue)
-            If Strings.Left(sTemp.Code, 3) <> "ZZZ" Then
+            Dim boDanga As Decimal
+            Decimal.TryParse(tJoin.Bodanga, boDanga)
+            If Strings.Left(tJoin.Code, 3) <> "ZZZ" Then
                 Dim blnJabo As Boolean = tJoin.Yakgu = "1" OrElse tJoin.Yakgu = "2"
-                Dim sper = If(blnJabo, JaboII, JaboI)
-                Dim Iper = If(blnJabo, IlII, IlI)
-                sTemp.Jbdanga = CStr(Convert.ToDouble(defValue) * sper)
-                sTemp.Ildanga = CStr(Convert.ToDouble(defValue) * Iper)
+                Dim jbPer = If(blnJabo, JaboII, JaboI)
+                Dim ilPer = If(blnJabo, IlII, IlI)
+                tJoin.Jbdanga = CStr(boDanga * jbPer)
+                tJoin.Ildanga = CStr(boDanga * ilPer)
             End If
 
             JkRepository.JkTableInsert(tJoin, Me.JkTable)
-            sTemp = Nothing
         End If
 
         YjRepository.YjReplaceAdd(tJoin, Me.YjTable)

@@ -171,7 +171,7 @@ Public Class User일괄자격확인
 
         Dim v = $"{My.Computer.FileSystem.SpecialDirectories.ProgramFiles}\SoftForum\ClientProxy\ClientProxy.exe"
         If System.IO.File.Exists(v) Then
-            Process.Start(v, CStr(0))
+            Process.Start(v, "0")
             Return True
         End If
 

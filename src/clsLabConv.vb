@@ -306,7 +306,6 @@ Public Class clsLabConv
 
 
         Dim bIdx As Integer = 0
-        Dim mIdx As Integer = 0
         Dim saveKey As String = Nothing
         Dim chAuto As Integer = 0
         Dim gdAuto As Integer = 0
@@ -364,7 +363,7 @@ Public Class clsLabConv
             laR.Key = chR.Saup + "," + chR.Weibgu + "," + chR.Chart + "," + chR.Yuhyung + "," + chR.Jinchal + "," +
                                         chR.Ymd + "," + chR.Gubun + "," + chR.SebuGubun + "," & chR.Dup1
 
-            laR.Dup = CInt(chR.Dup)
+            laR.Dup = chR.Dup
             laR.Barno = ""
             laR.ysCode = chR.ysCode
             laR.subCode = chR.subCode
