@@ -141,16 +141,12 @@ Public Class User약수가추가
 
     Private Function GetYsjkList() As List(Of HealthClaimModel)
 
-        Dim taA As List(Of HealthClaimModel)
-
         ' With all codes checked, the typed range is ignored.
         If ChkAllvalue = True Then
-            taA = YsJkRepository.GetAllValue(Me.YsTable, Me.JkTable, Me.Ymd, ChkKibonvalue)
+            Return YsJkRepository.GetAllValue(Me.YsTable, Me.JkTable, Me.Ymd, ChkKibonvalue)
         Else
-            taA = YsJkRepository.GetValue(Me.YsTable, Me.JkTable, Me.Scode, Me.Ecode, Me.Ymd, ChkKibonvalue)
+            Return YsJkRepository.GetValue(Me.YsTable, Me.JkTable, Me.Scode, Me.Ecode, Me.Ymd, ChkKibonvalue)
         End If
-
-        Return taA
     End Function
 
     Sub ysAdd()
@@ -172,17 +168,17 @@ Public Class User약수가추가
             Msg("코드입력이 잘 못 되었습니다.!!", MessageBoxButtons.OK, 1, "")
             Exit Sub
         End If
-        Dim taA = Me.GetYsjkList()
+        Dim ysjkList = Me.GetYsjkList()
         Dim no As Integer = 0
-        If taA.Count = 0 Then
+        If ysjkList.Count = 0 Then
             Msg("변환할 약수가가 없습니다.!!", MessageBoxButtons.OK, 1, "")
             Exit Sub
         End If
 
-        Dim allcnt = taA.Count
+        Dim allcnt = ysjkList.Count
         ' preCode holds only the last code seen, so each ZZZ code's jk rows (hjk for 한방) are
         ' deleted once per run of adjacent rows with that code, before anything is inserted for it.
-        For Each tJoin In taA
+        For Each tJoin In ysjkList
             no += 1
             If Me.chkHan.Checked = True Then
                 If Trim(preCode) <> Trim(tJoin.Code) And Strings.Left(tJoin.Code, 3) = "ZZZ" Then
@@ -262,7 +258,7 @@ Public Class User약수가추가
         YjRepository.YjReplaceAdd(tJoin, Me.YjTable)
     End Sub
 
-    Private Sub Textnember(ByVal sender As Object,
+    Private Sub TextNumber(ByVal sender As Object,
                            ByVal e As System.Windows.Forms.KeyPressEventArgs)
         If e.KeyChar <> ControlChars.Back _
         AndAlso Not Char.IsLetterOrDigit(e.KeyChar) _

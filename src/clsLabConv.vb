@@ -296,16 +296,16 @@ Public Class clsLabConv
         mySql += " ORDER BY ch_saup ASC, ch_weibgu ASC, ch_chart ASC, ch_yuhyung ASC, ch_jinchal ASC, ch_ymd ASC, ch_gubun ASC, ch_sebugubun ASC, ch_dup1 ASC, ch_dup ASC "
 
         Dim dt As DataTable = My_SELECT(myCon, mySql, WSREC.DBDir)
-        ' idx is the progress denominator, and the early return keeps it nonzero.
-        Dim idx As Integer = dt.Rows.Count
+        ' rowCount is the progress denominator, and the early return keeps it nonzero.
+        Dim rowCount As Integer = dt.Rows.Count
 
-        If idx = 0 Then
+        If rowCount = 0 Then
             dt.Dispose()
             Return
         End If
 
 
-        Dim bIdx As Integer = 0
+        Dim rowNo As Integer = 0
         Dim saveKey As String = Nothing
         Dim chAuto As Integer = 0
         Dim gdAuto As Integer = 0
@@ -317,11 +317,11 @@ Public Class clsLabConv
             Dim Key As String = chR.Saup + "," + chR.Weibgu + "," + chR.Chart + "," + chR.Yuhyung + "," + chR.Jinchal + "," +
                                         chR.Ymd + "," + chR.Gubun + "," + chR.SebuGubun + "," & chR.Dup1
 
-            bIdx += 1
+            rowNo += 1
 
-            Bar.Text = "검사인터페이스 변환(" & bIdx & "/" & idx & ") 처방일자:" & sFormat(chR.Ymd, "0000년 00월 00일") & " 차트번호:" & chR.Chart
+            Bar.Text = "검사인터페이스 변환(" & rowNo & "/" & rowCount & ") 처방일자:" & sFormat(chR.Ymd, "0000년 00월 00일") & " 차트번호:" & chR.Chart
             ' Int truncates, so row 1 of 3 shows 33 and the last row shows 100.
-            Bar.Value = CInt(Int(bIdx / idx * 100))
+            Bar.Value = CInt(Int(rowNo / rowCount * 100))
             DoEvents(5)
 
             ' 검사결과(gd03)의 상태를 수탁완료로 변경..
